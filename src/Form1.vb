@@ -27,6 +27,7 @@ Public Class Form1
         Dim s, message, filename As String
         message = txtMessage.Text & vbCrLf & vbCrLf & "Encrypted with KiwiCryptor ©2014"
         filename = InputBox("Specify New File Name", )
+        If filename = "" Then Exit Sub
         Dim Des3 As New Simple3Des(pass)
         s = Des3.EncryptData(message)
 
@@ -61,7 +62,7 @@ Public Class Form1
                 lblInfo.Text = "The data could not be decrypted with that password."
             End Try
         Catch ex As Exception
-            MsgBox("File Not Found")
+            MsgBox(If(TypeOf ex Is FileNotFoundException, "File Not Found", ex.Message))
             cmdReset.PerformClick()
         End Try
     End Sub
@@ -148,6 +149,12 @@ Public Class Form1
             Dim passwd As String
             passwd = InputBox("Enter the password:")
             Dim Des3 As New Simple3Des(passwd)
+            Try
+                Des3.DecryptData(originalFile)
+            Catch ex As System.Security.Cryptography.CryptographicException
+                lblInfo.Text = "The file could not be deleted with that password."
+                Exit Sub
+            End Try
 
             ' So now let's delete the file...
             s = MsgBox("Are you sure you want to delete this file?", MsgBoxStyle.YesNo)
@@ -159,7 +166,7 @@ Public Class Form1
             End If
 
         Catch ex As Exception
-            MsgBox("File Not Found")
+            MsgBox(If(TypeOf ex Is FileNotFoundException, "File Not Found", ex.Message))
             cmdReset.PerformClick()
         End Try
 

@@ -120,9 +120,11 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub DeleteRemovesTheFileOnYesOnly()
+    Public Sub DeleteRemovesTheFileOnYesWithItsPasswordOnly()
         Using form = Start.Open()
             Save(form, "secret", "pw", "todelete")
+            Assert.Empty(Click(form.cmdDelete, "todelete", "wrong"))
+            Assert.Equal("The file could not be deleted with that password.", form.lblInfo.Text)
             Click(form.cmdDelete, "todelete", "pw", DialogResult.No)
             Assert.True(File.Exists(Path.Combine(Folder, "todelete.txt")))
             Click(form.cmdDelete, "todelete", "pw", DialogResult.Yes)
