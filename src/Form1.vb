@@ -22,7 +22,7 @@ Public Class Form1
     End Sub
 
     'Encrypt the message and save it to a new file
-    Public Sub TestEncoding()
+    Public Sub EncryptToNewFile()
 
         Dim s, message, filename As String
         message = txtMessage.Text & vbCrLf & vbCrLf & "Encrypted with KiwiCryptor ©2014"
@@ -33,7 +33,7 @@ Public Class Form1
 
         If My.Computer.FileSystem.FileExists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Encrypted\" & filename & ".txt") Then
             MsgBox("File exists, please enter a different name")
-            TestEncoding()
+            EncryptToNewFile()
         Else
             lblInfo.Text = "Successfully encrypted using AES" & vbCrLf & "Encrypted Text:" & vbCrLf & vbCrLf & s
             My.Computer.FileSystem.WriteAllText(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Encrypted\" _
@@ -43,7 +43,7 @@ Public Class Form1
     End Sub
 
 
-    Public Sub TestDecoding()
+    Public Sub DecryptSavedFile()
         'decrypt a saved file
 
         Try
@@ -72,7 +72,7 @@ Public Class Form1
     End Sub
 
     Private Sub cmdDecrypt_Click(sender As System.Object, e As System.EventArgs) Handles cmdDecrypt.Click
-        TestDecoding()
+        DecryptSavedFile()
     End Sub
 
     Private Sub cmdReset_Click(sender As System.Object, e As System.EventArgs) Handles cmdReset.Click
@@ -108,7 +108,7 @@ Public Class Form1
             MsgBox("Password created successfully!")
             Me.Size = Me.MinimumSize
             GroupBox2.Enabled = True
-            TestEncoding()
+            EncryptToNewFile()
             txtMessage.Text = ""
             GroupBox1.Enabled = False
         Else
