@@ -26,7 +26,7 @@ Public Class Form1
 
         Dim s, message, filename As String
         message = txtMessage.Text & vbCrLf & vbCrLf & "Encrypted with KiwiCryptor ©2014"
-        filename = InputBox("Specify New File Name", )
+        filename = InputBox("Specify New File Name")
         If filename = "" Then Exit Sub
         Dim Des3 As New Simple3Des(pass)
         s = Des3.EncryptData(message)
@@ -85,8 +85,6 @@ Public Class Form1
     End Sub
 
     Private Sub Form1_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
-        Dim attr As FileAttributes = FileAttributes.Hidden
-
         ToolTip1.SetToolTip(Me.cmdDecrypt, "Select file to decrypt")
         ToolTip2.SetToolTip(Me.cmdEncrypt, "Encrypt text from text box")
         lblMessage.Text = "Enter text to encrypt:"
@@ -94,7 +92,7 @@ Public Class Form1
         'Create hidden folder in documents called Encrypted
         If System.IO.Directory.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Encrypted") = False Then
             System.IO.Directory.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Encrypted")
-            System.IO.File.SetAttributes(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Encrypted", attr)
+            System.IO.File.SetAttributes(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Encrypted", FileAttributes.Hidden)
         End If
 
         'Disable password entering on load
